@@ -1,0 +1,23 @@
+Public Class Form1
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnBrowse.Click
+
+        If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then txtPath.Text = OpenFileDialog1.FileName
+    End Sub
+
+    Sub OpenAccess(ByVal FileName As String, Optional Password As String = "")
+        Dim accAPP As Microsoft.Office.Interop.Access.Application
+
+        accAPP = CreateObject("Access.Application")
+        accAPP.Visible = True
+        ' False opens the database shared rather than exclusive.
+        accAPP.OpenCurrentDatabase(FileName, False, Password)
+    End Sub
+
+    Private Sub btnOpen_Click(sender As Object, e As EventArgs) Handles btnOpen.Click
+
+        ' Resolves against the working directory, not the executable folder, so starting from
+        ' another folder misses Start.accdb.
+        OpenAccess(IO.Directory.GetCurrentDirectory & "\Start.accdb", "<database-password>")
+    End Sub
+End Class
