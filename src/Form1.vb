@@ -16,8 +16,6 @@ Public Class Form1
 
     Private Sub btnOpen_Click(sender As Object, e As EventArgs) Handles btnOpen.Click
 
-        ' Resolves against the working directory, not the executable folder, so starting from
-        ' another folder misses Start.accdb.
-        OpenAccess(IO.Directory.GetCurrentDirectory & "\Start.accdb", "<database-password>")
+        OpenAccess(Windows.Forms.Application.StartupPath & "\Start.accdb", "<database-password>")
     End Sub
 End Class
