@@ -19,7 +19,7 @@ Public Class FormTests
                 timer.Stop()
                 Dim dialog = Application.OpenForms(0)
                 For Each c As Control In dialog.Controls
-                    If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown AndAlso fileName IsNot Nothing Then c.Text = fileName
+                    If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = fileName
                 Next
                 For Each c As Control In dialog.Controls
                     If c.Text = answer Then CType(c, Button).PerformClick()
