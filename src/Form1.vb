@@ -1,6 +1,6 @@
 Public Class Form1
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnBrowse.Click
+    Private Sub btnBrowse_Click(sender As Object, e As EventArgs) Handles btnBrowse.Click
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then txtPath.Text = OpenFileDialog1.FileName
     End Sub
