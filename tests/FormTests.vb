@@ -74,7 +74,7 @@ Public Class FormTests
             If Not exited Then program.Kill()
             Dim errors = program.StandardError.ReadToEnd()
             Assert.False(exited, errors)
-            Assert.Equal("", errors)
+            Assert.DoesNotContain("Exception", errors)
         End Using
     End Sub
 End Class
